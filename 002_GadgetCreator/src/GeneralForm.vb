@@ -74,7 +74,7 @@ Public Class GeneralForm
         End If
     End Sub
     Private Sub СвойстваГаджетаToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles СвойстваГаджетаToolStripMenuItem.Click
-        GadgetSetForm.Show()
+        XMLEditor.Show()
     End Sub
     Private Sub OpenToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles OpenToolStripMenuItem.Click
         Dim ofd = New OpenFileDialog()
@@ -230,7 +230,7 @@ Public Class GeneralForm
             ' gadget.xml is never opened as a text tab. The properties form is shown instead.
             If str = "gadget.xml" Then
                 MsgBox("В режиме 'Простой' нельзя редактировать файл gadget.xml в редакторе", MsgBoxStyle.Information, "Редактирование")
-                GadgetSetForm.Show()
+                XMLEditor.Show()
             End If
             ' EndsWith is case-sensitive, so an item named "a.HTML" opens no tab. .txt and .xml
             ' items also open none.

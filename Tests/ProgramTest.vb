@@ -1,0 +1,28 @@
+' Each test starts from an empty Documents\Gadget Creator folder and the default settings, and
+' closes every form it leaves open.
+Public MustInherit Class ProgramTest
+    Implements IDisposable
+
+    Protected ReadOnly Tmp As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments), "Gadget Creator", "tmp")
+
+    Protected Sub New()
+        Dim folder = Path.GetDirectoryName(Tmp)
+        If Directory.Exists(folder) Then Directory.Delete(folder, True)
+        Global.GadgetCreator.My.Settings.Reset()
+        Dialogs.Reset()
+    End Sub
+
+    ' The main window as the program creates it: the default instance of My.Forms, shown.
+    Protected Function MainForm() As Global.GadgetCreator.GeneralForm
+        Dim form = Global.GadgetCreator.My.MyProject.Forms.GeneralForm
+        form.Show()
+        Return form
+    End Function
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        For Each form In Application.OpenForms.Cast(Of Form)().ToArray()
+            form.Dispose()
+        Next
+        Dialogs.AssertAllAnswered()
+    End Sub
+End Class
