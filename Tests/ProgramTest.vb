@@ -3,7 +3,8 @@
 Public MustInherit Class ProgramTest
     Implements IDisposable
 
-    Protected ReadOnly Tmp As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments), "Gadget Creator", "tmp")
+    Protected Shared ReadOnly Documents As String = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments)
+    Protected Shared ReadOnly Tmp As String = Path.Combine(Documents, "Gadget Creator", "tmp")
 
     Protected Sub New()
         Dim folder = Path.GetDirectoryName(Tmp)

@@ -5,6 +5,10 @@ Imports Ionic.Zip
 
 Public Class GeneralForm
     Private Sub GeneralForm_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        Dim temppath As String = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\Gadget Creator"
+        ' The working folders are created at every start: New, Open and Save use tmp.
+        Directory.CreateDirectory(temppath)
+        Directory.CreateDirectory(temppath & "\tmp")
         Dim msg = Command()
         ' An empty command line means the form was started without a project, so nothing is
         ' opened.
@@ -16,11 +20,6 @@ Public Class GeneralForm
             msg = Replace(msg, Chr(34), "")
             Dim ext = Path.GetExtension(msg)
             If ext = ".gcp" Then
-                Dim temppath As String = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\Gadget Creator"
-                ' Only this handler creates the working folders. The Open handler uses the same
-                ' tmp path without creating it.
-                Directory.CreateDirectory(temppath)
-                Directory.CreateDirectory(temppath & "\tmp")
                 Using zip = Ionic.Zip.ZipFile.Read(msg)
                     Dim entry As ZipEntry
                     For Each entry In zip
@@ -31,11 +30,7 @@ Public Class GeneralForm
                         entry.Extract(temppath & "\tmp", ExtractExistingFileAction.OverwriteSilently)
                     Next entry
                 End Using
-                Try
-
-                Catch ex As Exception
-
-                End Try
+                openproject(temppath & "\tmp")
             Else
                 MsgBox("Файл, с расширением " & ext & ", не поддерживается Gadget Creator.", MsgBoxStyle.Exclamation, "Открытие файла...")
                 Exit Sub
@@ -44,7 +39,7 @@ Public Class GeneralForm
     End Sub
 
 #Region "MenuFunctions"
-    Private Sub NewToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles NewToolStripMenuItem.Click
+    Private Sub NewToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles NewToolStripMenuItem.Click, NewToolStripButton.Click
         If MsgBox("Все несохранённые данные будут стёрты. Продолжить?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Gadget Creator Beta Preview 2") = Yes Then
             ' Clear also removes the "general" page, so after this only the two new editor tabs
             ' exist.
@@ -76,7 +71,7 @@ Public Class GeneralForm
     Private Sub СвойстваГаджетаToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles СвойстваГаджетаToolStripMenuItem.Click
         XMLEditor.Show()
     End Sub
-    Private Sub OpenToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles OpenToolStripMenuItem.Click
+    Private Sub OpenToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles OpenToolStripMenuItem.Click, OpenToolStripButton.Click
         Dim ofd = New OpenFileDialog()
         ofd.Filter = "Проекты Gadget Creator|*.gcp"
         ofd.Title = "Открыть проект Gadget Creator"
@@ -91,67 +86,91 @@ Public Class GeneralForm
                         entry.Extract(temppath, ExtractExistingFileAction.OverwriteSilently)
                     Next entry
                 End Using
-                Try
-                    ' A project without gadget.xml is refused. Files already extracted stay in
-                    ' tmp.
-                    If Not File.Exists(temppath & "\gadget.xml") Then
-                        MsgBox("Проект повреждён и не может быть открыт!", MsgBoxStyle.Information, "Открытие проекта...")
-                        Exit Sub
-                    End If
-                    ' A missing gadget.html is created on disk from the settings template, so the
-                    ' page that opens always has a file to save to.
-                    If Not File.Exists(temppath & "\gadget.html") Then
-                        Dim wr As New StreamWriter(temppath & "\gadget.html")
-                        wr.Write(My.Settings.htmlsyntax)
-                        wr.Close()
-                        Dim tbp As New TabPage
-                        tbp.Name = "gadget.html"
-                        tbp.Text = "Гаджет"
-                        Dim ftb As New FastColoredTextBox
-                        ftb.Language = Language.HTML
-                        ftb.Text = My.Settings.htmlsyntax
-                        ftb.Dock = DockStyle.Fill
-                        tbp.Controls.Add(ftb)
-                        tabcontrol.TabPages.Add(tbp)
-                    Else
-                        Dim sr As New StreamReader(temppath & "\gadget.html")
-                        Dim tbp As New TabPage
-                        tbp.Name = "gadget.html"
-                        tbp.Text = "Гаджет"
-                        Dim ftb As New FastColoredTextBox
-                        ftb.Language = Language.HTML
-                        ftb.Text = sr.ReadToEnd
-                        sr.Close()
-                        ftb.Dock = DockStyle.Fill
-                        tbp.Controls.Add(ftb)
-                        tabcontrol.TabPages.Add(tbp)
-                    End If
-                Catch ex As Exception
-                    MsgBox(ex.Message, MsgBoxStyle.Critical, "Ошибка")
-                End Try
+                openproject(temppath)
             Else
                 MsgBox("Файл, с расширением " & ext & ", не является проектом Gadget Creator")
             End If
         End If
     End Sub
-    Private Sub SaveToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SaveToolStripMenuItem.Click
-        If wassaved = True Then
+    ''' <summary>
+    ''' Opens an unpacked project from tmp, for File > Open and for a .gcp on the command line.
+    ''' </summary>
+    Private Sub openproject(ByVal temppath As String)
+        Try
+            ' A project without gadget.xml is refused. Files already extracted stay in
+            ' tmp.
+            If Not File.Exists(temppath & "\gadget.xml") Then
+                MsgBox("Проект повреждён и не может быть открыт!", MsgBoxStyle.Information, "Открытие проекта...")
+                Exit Sub
+            End If
+            ' A missing gadget.html is created on disk from the settings template, so the
+            ' page that opens always has a file to save to.
+            If Not File.Exists(temppath & "\gadget.html") Then
+                Dim wr As New StreamWriter(temppath & "\gadget.html")
+                wr.Write(My.Settings.htmlsyntax)
+                wr.Close()
+                Dim tbp As New TabPage
+                tbp.Name = "gadget.html"
+                tbp.Text = "Гаджет"
+                Dim ftb As New FastColoredTextBox
+                ftb.Language = Language.HTML
+                ftb.Text = My.Settings.htmlsyntax
+                ftb.Dock = DockStyle.Fill
+                tbp.Controls.Add(ftb)
+                tabcontrol.TabPages.Add(tbp)
+            Else
+                Dim sr As New StreamReader(temppath & "\gadget.html", System.Text.Encoding.GetEncoding(1251))
+                Dim tbp As New TabPage
+                tbp.Name = "gadget.html"
+                tbp.Text = "Гаджет"
+                Dim ftb As New FastColoredTextBox
+                ftb.Language = Language.HTML
+                ftb.Text = sr.ReadToEnd
+                sr.Close()
+                ftb.Dock = DockStyle.Fill
+                tbp.Controls.Add(ftb)
+                tabcontrol.TabPages.Add(tbp)
+            End If
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "Ошибка")
+        End Try
+    End Sub
+    Private Sub SaveToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SaveToolStripMenuItem.Click, SaveToolStripButton.Click
+        ' The first save asks where the project file goes; later saves reuse that path.
+        If wassaved = False Then
+            Dim sfd = New SaveFileDialog()
+            sfd.Filter = "Проекты Gadget Creator|*.gcp"
+            sfd.Title = "Сохранить проект Gadget Creator"
+            If sfd.ShowDialog() <> DialogResult.OK Then Exit Sub
+            wherewassaved = sfd.FileName
+            wassaved = True
         End If
         Try
             Dim temppath As String = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\Gadget Creator\tmp"
             tabcontrol.SelectedIndex = 0
-            ' Each tab must hold its FastColoredTextBox as Controls(0). Any exception raised while
+            ' Pages that hold no editor, such as "general", are skipped. Any exception raised while
             ' saving is swallowed, so a failed write gives no message.
             For Each tbp As TabPage In tabcontrol.TabPages
+                If tbp.Controls.Count = 0 OrElse Not TypeOf tbp.Controls(0) Is FastColoredTextBox Then Continue For
                 ' Files are written in Windows-1251, and the list view reads them back in the same
                 ' code page.
                 Dim wr As New StreamWriter(temppath & "\" & tbp.Name, False, System.Text.Encoding.GetEncoding(1251))
                 wr.Write(DirectCast(tbp.Controls(0), FastColoredTextBox).Text)
                 wr.Close()
             Next
+            packfolder(temppath, wherewassaved)
         Catch ex As Exception
 
         End Try
+    End Sub
+    ''' <summary>
+    ''' Packs the files of a folder into a zip archive: a project file (.gcp) or a gadget (.gadget).
+    ''' </summary>
+    Private Shared Sub packfolder(ByVal folder As String, ByVal archive As String)
+        Using zip As New ZipFile
+            zip.AddDirectory(folder)
+            zip.Save(archive)
+        End Using
     End Sub
     Private Sub UndoToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles UndoToolStripMenuItem.Click
         ' SelectedTab is Nothing when no tabs are open. The edit commands also require the
@@ -161,19 +180,28 @@ Public Class GeneralForm
     Private Sub RedoToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles RedoToolStripMenuItem.Click
         DirectCast(tabcontrol.SelectedTab.Controls(0), FastColoredTextBox).Redo()
     End Sub
-    Private Sub cut_Click(sender As Object, e As EventArgs) Handles cut.Click
+    Private Sub cut_Click(sender As Object, e As EventArgs) Handles cut.Click, CutToolStripButton.Click
         DirectCast(tabcontrol.SelectedTab.Controls(0), FastColoredTextBox).Cut()
     End Sub
-    Private Sub copy_Click(sender As Object, e As EventArgs) Handles copy.Click
+    Private Sub copy_Click(sender As Object, e As EventArgs) Handles copy.Click, CopyToolStripButton.Click
         DirectCast(tabcontrol.SelectedTab.Controls(0), FastColoredTextBox).Copy()
     End Sub
-    Private Sub paste_Click(sender As Object, e As EventArgs) Handles paste.Click
+    Private Sub paste_Click(sender As Object, e As EventArgs) Handles paste.Click, PasteToolStripButton.Click
         DirectCast(tabcontrol.SelectedTab.Controls(0), FastColoredTextBox).Paste()
     End Sub
     Private Sub selectall_Click(sender As Object, e As EventArgs) Handles selectall.Click
         DirectCast(tabcontrol.SelectedTab.Controls(0), FastColoredTextBox).SelectAll()
     End Sub
     Private Sub КомпилироватьToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles КомпилироватьToolStripMenuItem.Click
+        Dim sfd = New SaveFileDialog()
+        sfd.Filter = "Гаджеты|*.gadget"
+        sfd.Title = "Компилировать гаджет"
+        If sfd.ShowDialog() = DialogResult.OK Then
+            packfolder(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\Gadget Creator\tmp", sfd.FileName)
+        End If
+    End Sub
+    Private Sub ExitToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ExitToolStripMenuItem.Click
+        Me.Close()
     End Sub
     Private Sub ОбзорФайловToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles browser.Click
         ' The list is reloaded both when the panel is shown and when it is hidden.
