@@ -5,8 +5,10 @@ Public Class XMLEditor
         Else
             FastColoredTextBox1.ShowLineNumbers = False
         End If
-        ' Same folder and file name that Button2 writes, read as UTF-8 to match the writer.
+        ' Same folder and file name that Button2 writes, read as UTF-8 to match the writer. A new
+        ' project has no gadget.xml yet: the text stays empty and OK creates the file.
         Dim tmp As String = System.Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\Gadget Creator\tmp\"
+        If Not System.IO.File.Exists(tmp & "gadget.xml") Then Exit Sub
         Dim xmlfile As New System.IO.StreamReader(tmp & "gadget.xml", System.Text.Encoding.UTF8)
         FastColoredTextBox1.Text = xmlfile.ReadToEnd()
         xmlfile.Close()

@@ -45,7 +45,7 @@ Public Class CreateFile
 
                     Dim tp As New TabPage
                     tp.Text = TextBox1.Text & ext
-                    tp.AccessibleDescription = TextBox1.Text & ext
+                    tp.Name = TextBox1.Text & ext
                     Dim fctb As New FastColoredTextBoxNS.FastColoredTextBox
                     fctb.Language = FastColoredTextBoxNS.Language.HTML
 

@@ -328,6 +328,28 @@ Public Class GeneralForm
     Private Sub НовыйФайлToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles НовыйФайлToolStripMenuItem.Click
         CreateFile.Show()
     End Sub
+    Private Sub СуществующийФайлToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles СуществующийФайлToolStripMenuItem.Click
+        Dim ofd = New OpenFileDialog()
+        ofd.Title = "Добавить существующий файл"
+        If ofd.ShowDialog() = DialogResult.OK Then
+            Dim target As String = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\Gadget Creator\tmp\" & Path.GetFileName(ofd.FileName)
+            If File.Exists(target) Then
+                MsgBox("Файл с таким именем уже существует!", MsgBoxStyle.Exclamation, "Ошибка")
+            Else
+                File.Copy(ofd.FileName, target)
+                refreshfiles()
+            End If
+        End If
+    End Sub
+    Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
+        ' Deletes the selected file from tmp and closes its tab.
+        If ListView1.SelectedItems.Count > 0 Then
+            Dim str As String = ListView1.SelectedItems(0).Text
+            File.Delete(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\Gadget Creator\tmp\" & str)
+            tabcontrol.TabPages.RemoveByKey(str)
+            refreshfiles()
+        End If
+    End Sub
     ''' <summary>
     ''' Skips any archive entry whose resolved path would fall outside the base folder. For example,
     ''' with base "...\Gadget Creator\tmp" and entry "..\a.js", the target is "...\Gadget
