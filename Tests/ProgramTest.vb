@@ -9,7 +9,10 @@ Public MustInherit Class ProgramTest
     Protected Sub New()
         Dim folder = Path.GetDirectoryName(Tmp)
         If Directory.Exists(folder) Then Directory.Delete(folder, True)
-        Global.GadgetCreator.My.Settings.Reset()
+        ' Default settings, as on a new machine: Mono keeps user.config under this folder.
+        Dim config = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData), "GadgetCreator.Tests")
+        If Directory.Exists(config) Then Directory.Delete(config, True)
+        Global.GadgetCreator.My.Settings.Reload()
         Dialogs.Reset()
     End Sub
 

@@ -9,6 +9,14 @@ Public Class GeneralForm
         ' The working folders are created at every start: New, Open and Save use tmp.
         Directory.CreateDirectory(temppath)
         Directory.CreateDirectory(temppath & "\tmp")
+        ' The menu style chosen in SettingsForm takes effect here, at the next start.
+        If My.Settings.style = "Visual Studio" Then
+            MenuStrip1.Renderer = New ToolStripProfessionalRenderer(New VisualStudio)
+        ElseIf My.Settings.style = "Aero Black" Then
+            MenuStrip1.Renderer = New ToolStripProfessionalRenderer(New AeroBlack)
+        ElseIf My.Settings.style = "Microsoft Office" Then
+            MenuStrip1.Renderer = New ToolStripProfessionalRenderer(New CustomColorTable)
+        End If
         Dim msg = Command()
         ' An empty command line means the form was started without a project, so nothing is
         ' opened.
@@ -199,6 +207,9 @@ Public Class GeneralForm
         If sfd.ShowDialog() = DialogResult.OK Then
             packfolder(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\Gadget Creator\tmp", sfd.FileName)
         End If
+    End Sub
+    Private Sub НастройкиToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles НастройкиToolStripMenuItem.Click
+        SettingsForm.Show()
     End Sub
     Private Sub ExitToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ExitToolStripMenuItem.Click
         Me.Close()
