@@ -1,4 +1,3 @@
-Imports FastColoredTextBoxNS
 Imports GadgetCreator
 
 Public Class FileBrowserTests
@@ -14,10 +13,6 @@ Public Class FileBrowserTests
         item.Focused = True
         item.Selected = True
     End Sub
-
-    Private Shared Function Editor(page As TabPage) As FastColoredTextBox
-        Return DirectCast(page.Controls(0), FastColoredTextBox)
-    End Function
 
     Private Shared Function OpenForm(Of T As Form)() As T
         Return Application.OpenForms.OfType(Of T)().SingleOrDefault()

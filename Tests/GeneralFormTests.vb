@@ -1,12 +1,7 @@
-Imports FastColoredTextBoxNS
 Imports Ionic.Zip
 
 Public Class GeneralFormTests
     Inherits ProgramTest
-
-    Private Shared Function Editor(page As TabPage) As FastColoredTextBox
-        Return DirectCast(page.Controls(0), FastColoredTextBox)
-    End Function
 
     ' A .gcp holding the given files, made as the program's Save makes one.
     Friend Shared Function Project(file As String, ParamArray entries() As String) As String

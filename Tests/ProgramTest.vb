@@ -23,6 +23,10 @@ Public MustInherit Class ProgramTest
         Return form
     End Function
 
+    Protected Shared Function Editor(page As TabPage) As FastColoredTextBoxNS.FastColoredTextBox
+        Return DirectCast(page.Controls(0), FastColoredTextBoxNS.FastColoredTextBox)
+    End Function
+
     Public Sub Dispose() Implements IDisposable.Dispose
         For Each form In Application.OpenForms.Cast(Of Form)().ToArray()
             form.Dispose()
