@@ -4,6 +4,8 @@ Public Class SettingsForm
         ' A stored style matching none of the three items leaves nothing selected and no preview
         ' picture.
         styles.SelectedItem = My.Settings.style
+        ' Selecting the stored style raises SelectedIndexChanged, but nothing has been changed yet.
+        Label1.Visible = False
         If My.Settings.style = "Visual Studio" Then
             stylepicture.Image = My.Resources.vs
         ElseIf My.Settings.style = "Aero Black" Then

@@ -27,8 +27,9 @@ Public Class XMLEditor
             xmlfile.Close()
         Catch ex As Exception
             MsgBox(ex.Message)
+            Exit Sub
         End Try
-        ' Runs whether or not the write succeeded. A failure is reported only by the message box.
+        ' Reached only when the write succeeded. After a failure the form stays open with the text.
         Me.Close()
     End Sub
 
