@@ -65,9 +65,11 @@ Public Class FileBrowserTests
         Assert.Equal({"old.js"}, Directory.GetFiles(Tmp).Select(Function(f) Path.GetFileName(f)))
         Assert.Equal("kept", File.ReadAllText(Path.Combine(Tmp, "old.js")))
 
+        Global.GadgetCreator.My.Settings.htmlsyntax = "<p>Привет</p>"
         CreateWith(form, "index", 0)
         Assert.Null(OpenForm(Of CreateFile)())
-        Assert.Equal(Global.GadgetCreator.My.Settings.htmlsyntax, File.ReadAllText(Path.Combine(Tmp, "index.html")))
+        Assert.Equal("<p>Привет</p>", Editor(form.tabcontrol.SelectedTab).Text)
+        Assert.Equal("<p>Привет</p>", File.ReadAllText(Path.Combine(Tmp, "index.html"), Text.Encoding.GetEncoding(1251)))
         Assert.Equal("index.html", form.tabcontrol.SelectedTab.Name)
         Assert.Equal({"index.html", "old.js"}, Names(form))
 
@@ -131,6 +133,9 @@ Public Class FileBrowserTests
     <Fact>
     Public Sub EditCommandsActOnTheSelectedTab()
         Dim form = MainForm()
+        ' The start page holds no editor: the commands do nothing there.
+        form.UndoToolStripMenuItem.PerformClick()
+        form.CutToolStripButton.PerformClick()
         Dialogs.Answer(Dialogs.Press("Yes"))
         form.NewToolStripMenuItem.PerformClick()
         Dim gadget = Editor(form.tabcontrol.TabPages("gadget.html"))

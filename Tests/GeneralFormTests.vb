@@ -37,10 +37,24 @@ Public Class GeneralFormTests
     <Fact>
     Public Sub OpenShowsGadgetHtmlAndRefusesAProjectWithoutGadgetXml()
         Dim form = MainForm()
+        Dialogs.Answer(Dialogs.Press("Yes"))
+        form.NewToolStripMenuItem.PerformClick()
         Dim good = Project(Path.Combine(Documents, "good.gcp"), "gadget.xml", "<gadget/>", "gadget.html", "<p>Привет</p>")
         Dialogs.Answer(Dialogs.ChooseFile(good))
         form.OpenToolStripButton.PerformClick()
+        Assert.Equal({"gadget.html"}, form.tabcontrol.TabPages.Cast(Of TabPage)().Select(Function(p) p.Name))
         Assert.Equal("<p>Привет</p>", Editor(form.tabcontrol.TabPages("gadget.html")).Text)
+
+        ' A project without gadget.html, opened twice: the page made from the template is read back.
+        File.Delete(Path.Combine(Tmp, "gadget.html"))
+        Global.GadgetCreator.My.Settings.htmlsyntax = "<p>Шаблон</p>"
+        Dim bare = Project(Path.Combine(Documents, "bare.gcp"), "gadget.xml", "<gadget/>")
+        For i = 1 To 2
+            Dialogs.Answer(Dialogs.ChooseFile(bare))
+            form.OpenToolStripMenuItem.PerformClick()
+        Next
+        Assert.Equal({"gadget.html"}, form.tabcontrol.TabPages.Cast(Of TabPage)().Select(Function(p) p.Name))
+        Assert.Equal("<p>Шаблон</p>", Editor(form.tabcontrol.TabPages("gadget.html")).Text)
 
         form.tabcontrol.TabPages.RemoveByKey("gadget.html")
         File.Delete(Path.Combine(Tmp, "gadget.xml"))
@@ -72,6 +86,17 @@ Public Class GeneralFormTests
         form.OpenToolStripMenuItem.PerformClick()
         Assert.Equal("<b>later</b>", Editor(form.tabcontrol.TabPages("gadget.html")).Text)
         Assert.Equal({"gadget.html", "settings.html"}, Directory.GetFiles(Tmp).Select(Function(f) Path.GetFileName(f)).Where(Function(f) f <> "gadget.xml").OrderBy(Function(f) f))
+
+        ' The opened project is saved where the user chooses, not over the project saved before.
+        Dim copy = Path.Combine(Documents, "copy.gcp")
+        Dialogs.Answer(Dialogs.ChooseFile(copy))
+        form.SaveToolStripMenuItem.PerformClick()
+        Assert.True(IO.File.Exists(copy))
+
+        Directory.Delete(Tmp, True)
+        Dialogs.Answer(Dialogs.Press("OK"))
+        form.SaveToolStripMenuItem.PerformClick()
+        Assert.Equal("Ошибка", Dialogs.Captions.Last())
     End Sub
 
     <Fact>

@@ -33,14 +33,15 @@ Public Class CreateFile
                 MsgBox("Файл с таким именем уже существует!", MsgBoxStyle.Exclamation, "Ошибка")
             Else
                 Try
-                    Dim sw As New StreamWriter(userdata & TextBox1.Text & ext)
+                    Dim sw As New StreamWriter(userdata & TextBox1.Text & ext, False, System.Text.Encoding.GetEncoding(1251))
                     If ext = ".html" Then
                         sw.Write(My.Settings.htmlsyntax)
                     Else
                         sw.Write("")
                     End If
 
-                    ' Closing flushes the writer, so the read-back below sees the template.
+                    ' Closing flushes the writer, so the read-back below sees the template, in the
+                    ' same code page it was written in.
                     sw.Close()
 
                     Dim tp As New TabPage
@@ -60,10 +61,10 @@ Public Class CreateFile
                     GeneralForm.tabcontrol.SelectedTab = tp
                     GeneralForm.refreshfiles()
                     ' Reached only when every step succeeds; if any step throws, the dialog stays
-                    ' open.
+                    ' open and shows why.
                     Me.Close()
                 Catch ex As Exception
-
+                    MsgBox(ex.Message, MsgBoxStyle.Critical, "Ошибка")
                 End Try
             End If
         End If

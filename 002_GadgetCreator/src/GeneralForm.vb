@@ -28,16 +28,21 @@ Public Class GeneralForm
             msg = Replace(msg, Chr(34), "")
             Dim ext = Path.GetExtension(msg)
             If ext = ".gcp" Then
-                Using zip = Ionic.Zip.ZipFile.Read(msg)
-                    Dim entry As ZipEntry
-                    For Each entry In zip
-                        If Not IsInsideFolder(temppath & "\tmp", entry.FileName) Then Continue For
-                        ' Matching files are overwritten. Files that are not in the archive stay
-                        ' behind from earlier projects, because nothing here empties tmp, so
-                        ' refreshfiles also lists them.
-                        entry.Extract(temppath & "\tmp", ExtractExistingFileAction.OverwriteSilently)
-                    Next entry
-                End Using
+                Try
+                    Using zip = Ionic.Zip.ZipFile.Read(msg)
+                        Dim entry As ZipEntry
+                        For Each entry In zip
+                            If Not IsInsideFolder(temppath & "\tmp", entry.FileName) Then Continue For
+                            ' Matching files are overwritten. Files that are not in the archive stay
+                            ' behind from earlier projects, because nothing here empties tmp, so
+                            ' refreshfiles also lists them.
+                            entry.Extract(temppath & "\tmp", ExtractExistingFileAction.OverwriteSilently)
+                        Next entry
+                    End Using
+                Catch ex As Exception
+                    MsgBox(ex.Message, MsgBoxStyle.Critical, "Ошибка")
+                    Exit Sub
+                End Try
                 openproject(temppath & "\tmp")
             Else
                 MsgBox("Файл, с расширением " & ext & ", не поддерживается Gadget Creator.", MsgBoxStyle.Exclamation, "Открытие файла...")
@@ -87,13 +92,18 @@ Public Class GeneralForm
             Dim ext = Path.GetExtension(ofd.FileName)
             If ext = ".gcp" Then
                 Dim temppath As String = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\Gadget Creator\tmp"
-                Using zip = Ionic.Zip.ZipFile.Read(ofd.FileName)
-                    Dim entry As ZipEntry
-                    For Each entry In zip
-                        If Not IsInsideFolder(temppath, entry.FileName) Then Continue For
-                        entry.Extract(temppath, ExtractExistingFileAction.OverwriteSilently)
-                    Next entry
-                End Using
+                Try
+                    Using zip = Ionic.Zip.ZipFile.Read(ofd.FileName)
+                        Dim entry As ZipEntry
+                        For Each entry In zip
+                            If Not IsInsideFolder(temppath, entry.FileName) Then Continue For
+                            entry.Extract(temppath, ExtractExistingFileAction.OverwriteSilently)
+                        Next entry
+                    End Using
+                Catch ex As Exception
+                    MsgBox(ex.Message, MsgBoxStyle.Critical, "Ошибка")
+                    Exit Sub
+                End Try
                 openproject(temppath)
             Else
                 MsgBox("Файл, с расширением " & ext & ", не является проектом Gadget Creator")
@@ -111,10 +121,17 @@ Public Class GeneralForm
                 MsgBox("Проект повреждён и не может быть открыт!", MsgBoxStyle.Information, "Открытие проекта...")
                 Exit Sub
             End If
-            ' A missing gadget.html is created on disk from the settings template, so the
-            ' page that opens always has a file to save to.
+            ' The editor tabs of the project open before are closed, so Save writes none of them
+            ' over this project's files, and the first Save asks where this project goes.
+            For i = tabcontrol.TabCount - 1 To 0 Step -1
+                Dim page As TabPage = tabcontrol.TabPages(i)
+                If page.Controls.Count > 0 AndAlso TypeOf page.Controls(0) Is FastColoredTextBox Then tabcontrol.TabPages.RemoveAt(i)
+            Next
+            wassaved = False
+            ' A missing gadget.html is created on disk from the settings template, in Windows-1251
+            ' as Save writes it, so the page that opens always has a file to save to.
             If Not File.Exists(temppath & "\gadget.html") Then
-                Dim wr As New StreamWriter(temppath & "\gadget.html")
+                Dim wr As New StreamWriter(temppath & "\gadget.html", False, System.Text.Encoding.GetEncoding(1251))
                 wr.Write(My.Settings.htmlsyntax)
                 wr.Close()
                 Dim tbp As New TabPage
@@ -156,8 +173,8 @@ Public Class GeneralForm
         Try
             Dim temppath As String = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\Gadget Creator\tmp"
             tabcontrol.SelectedIndex = 0
-            ' Pages that hold no editor, such as "general", are skipped. Any exception raised while
-            ' saving is swallowed, so a failed write gives no message.
+            ' Pages that hold no editor, such as "general", are skipped. A failed write, such as
+            ' a missing tmp folder, is reported with a message.
             For Each tbp As TabPage In tabcontrol.TabPages
                 If tbp.Controls.Count = 0 OrElse Not TypeOf tbp.Controls(0) Is FastColoredTextBox Then Continue For
                 ' Files are written in Windows-1251, and the list view reads them back in the same
@@ -168,7 +185,7 @@ Public Class GeneralForm
             Next
             packfolder(temppath, wherewassaved)
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "Ошибка")
         End Try
     End Sub
     ''' <summary>
@@ -180,25 +197,31 @@ Public Class GeneralForm
             zip.Save(archive)
         End Using
     End Sub
+    ''' <summary>
+    ''' The selected tab's editor, or Nothing when no tab is open or the selected page holds no
+    ''' editor, such as "general": the edit commands then do nothing.
+    ''' </summary>
+    Private Function selectededitor() As FastColoredTextBox
+        If tabcontrol.SelectedTab Is Nothing OrElse tabcontrol.SelectedTab.Controls.Count = 0 Then Return Nothing
+        Return TryCast(tabcontrol.SelectedTab.Controls(0), FastColoredTextBox)
+    End Function
     Private Sub UndoToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles UndoToolStripMenuItem.Click
-        ' SelectedTab is Nothing when no tabs are open. The edit commands also require the
-        ' selected tab's first control to be the editor.
-        DirectCast(tabcontrol.SelectedTab.Controls(0), FastColoredTextBox).Undo()
+        selectededitor()?.Undo()
     End Sub
     Private Sub RedoToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles RedoToolStripMenuItem.Click
-        DirectCast(tabcontrol.SelectedTab.Controls(0), FastColoredTextBox).Redo()
+        selectededitor()?.Redo()
     End Sub
     Private Sub cut_Click(sender As Object, e As EventArgs) Handles cut.Click, CutToolStripButton.Click
-        DirectCast(tabcontrol.SelectedTab.Controls(0), FastColoredTextBox).Cut()
+        selectededitor()?.Cut()
     End Sub
     Private Sub copy_Click(sender As Object, e As EventArgs) Handles copy.Click, CopyToolStripButton.Click
-        DirectCast(tabcontrol.SelectedTab.Controls(0), FastColoredTextBox).Copy()
+        selectededitor()?.Copy()
     End Sub
     Private Sub paste_Click(sender As Object, e As EventArgs) Handles paste.Click, PasteToolStripButton.Click
-        DirectCast(tabcontrol.SelectedTab.Controls(0), FastColoredTextBox).Paste()
+        selectededitor()?.Paste()
     End Sub
     Private Sub selectall_Click(sender As Object, e As EventArgs) Handles selectall.Click
-        DirectCast(tabcontrol.SelectedTab.Controls(0), FastColoredTextBox).SelectAll()
+        selectededitor()?.SelectAll()
     End Sub
     Private Sub КомпилироватьToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles КомпилироватьToolStripMenuItem.Click
         Dim sfd = New SaveFileDialog()
