@@ -124,8 +124,7 @@ Public Class GeneralForm
             ' The editor tabs of the project open before are closed, so Save writes none of them
             ' over this project's files, and the first Save asks where this project goes.
             For i = tabcontrol.TabCount - 1 To 0 Step -1
-                Dim page As TabPage = tabcontrol.TabPages(i)
-                If page.Controls.Count > 0 AndAlso TypeOf page.Controls(0) Is FastColoredTextBox Then tabcontrol.TabPages.RemoveAt(i)
+                If editorof(tabcontrol.TabPages(i)) IsNot Nothing Then tabcontrol.TabPages.RemoveAt(i)
             Next
             wassaved = False
             ' A missing gadget.html is created on disk from the settings template, in Windows-1251
@@ -176,7 +175,7 @@ Public Class GeneralForm
             ' Pages that hold no editor, such as "general", are skipped. A failed write, such as
             ' a missing tmp folder, is reported with a message.
             For Each tbp As TabPage In tabcontrol.TabPages
-                If tbp.Controls.Count = 0 OrElse Not TypeOf tbp.Controls(0) Is FastColoredTextBox Then Continue For
+                If editorof(tbp) Is Nothing Then Continue For
                 ' Files are written in Windows-1251, and the list view reads them back in the same
                 ' code page.
                 Dim wr As New StreamWriter(temppath & "\" & tbp.Name, False, System.Text.Encoding.GetEncoding(1251))
@@ -198,30 +197,30 @@ Public Class GeneralForm
         End Using
     End Sub
     ''' <summary>
-    ''' The selected tab's editor, or Nothing when no tab is open or the selected page holds no
-    ''' editor, such as "general": the edit commands then do nothing.
+    ''' A tab's editor, or Nothing when there is no tab (no tab selected) or the page holds no
+    ''' editor, such as "general": Open and Save pass such pages by, the edit commands do nothing.
     ''' </summary>
-    Private Function selectededitor() As FastColoredTextBox
-        If tabcontrol.SelectedTab Is Nothing OrElse tabcontrol.SelectedTab.Controls.Count = 0 Then Return Nothing
-        Return TryCast(tabcontrol.SelectedTab.Controls(0), FastColoredTextBox)
+    Private Shared Function editorof(ByVal page As TabPage) As FastColoredTextBox
+        If page Is Nothing OrElse page.Controls.Count = 0 Then Return Nothing
+        Return TryCast(page.Controls(0), FastColoredTextBox)
     End Function
     Private Sub UndoToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles UndoToolStripMenuItem.Click
-        selectededitor()?.Undo()
+        editorof(tabcontrol.SelectedTab)?.Undo()
     End Sub
     Private Sub RedoToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles RedoToolStripMenuItem.Click
-        selectededitor()?.Redo()
+        editorof(tabcontrol.SelectedTab)?.Redo()
     End Sub
     Private Sub cut_Click(sender As Object, e As EventArgs) Handles cut.Click, CutToolStripButton.Click
-        selectededitor()?.Cut()
+        editorof(tabcontrol.SelectedTab)?.Cut()
     End Sub
     Private Sub copy_Click(sender As Object, e As EventArgs) Handles copy.Click, CopyToolStripButton.Click
-        selectededitor()?.Copy()
+        editorof(tabcontrol.SelectedTab)?.Copy()
     End Sub
     Private Sub paste_Click(sender As Object, e As EventArgs) Handles paste.Click, PasteToolStripButton.Click
-        selectededitor()?.Paste()
+        editorof(tabcontrol.SelectedTab)?.Paste()
     End Sub
     Private Sub selectall_Click(sender As Object, e As EventArgs) Handles selectall.Click
-        selectededitor()?.SelectAll()
+        editorof(tabcontrol.SelectedTab)?.SelectAll()
     End Sub
     Private Sub КомпилироватьToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles КомпилироватьToolStripMenuItem.Click
         Dim sfd = New SaveFileDialog()
