@@ -17,19 +17,19 @@ Public Class GeneralForm
         ElseIf My.Settings.style = "Microsoft Office" Then
             MenuStrip1.Renderer = New ToolStripProfessionalRenderer(New CustomColorTable)
         End If
-        Dim msg = Command()
+        Dim commandline = Command()
         ' An empty command line means the form was started without a project, so nothing is
         ' opened.
-        If msg = "" Then
+        If commandline = "" Then
             Exit Sub
         Else
             ' This removes every double quote from the command line, so a quoted path containing
             ' spaces can be passed to Path.GetExtension and ZipFile.Read.
-            msg = Replace(msg, Chr(34), "")
-            Dim ext = Path.GetExtension(msg)
+            commandline = Replace(commandline, ControlChars.Quote, "")
+            Dim ext = Path.GetExtension(commandline)
             If ext = ".gcp" Then
                 Try
-                    Using zip = Ionic.Zip.ZipFile.Read(msg)
+                    Using zip = Ionic.Zip.ZipFile.Read(commandline)
                         Dim entry As ZipEntry
                         For Each entry In zip
                             If Not IsInsideFolder(temppath & "\tmp", entry.FileName) Then Continue For
@@ -179,7 +179,7 @@ Public Class GeneralForm
                 ' Files are written in Windows-1251, and the list view reads them back in the same
                 ' code page.
                 Dim wr As New StreamWriter(temppath & "\" & tbp.Name, False, System.Text.Encoding.GetEncoding(1251))
-                wr.Write(DirectCast(tbp.Controls(0), FastColoredTextBox).Text)
+                wr.Write(tbp.Controls(0).Text)
                 wr.Close()
             Next
             packfolder(temppath, wherewassaved)
@@ -253,8 +253,8 @@ Public Class GeneralForm
         Dim info As FileInfo
         Try
             ListView1.Items.Clear()
-            Dim templatepath As String = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\Gadget Creator\tmp"
-            Dim tempdirectory As DirectoryInfo = New DirectoryInfo(templatepath)
+            Dim temppath As String = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\Gadget Creator\tmp"
+            Dim tempdirectory As DirectoryInfo = New DirectoryInfo(temppath)
             ' Index into tiles: 0 html, 1 xml, 2 js, 3 txt, 4 css. The list is sorted ascending,
             ' so items appear by name, not grouped by type.
             fileEntries = tempdirectory.GetFiles("*.html")
@@ -287,20 +287,19 @@ Public Class GeneralForm
         ' SelectedIndexChanged also fires when the selection is cleared. In that case there is
         ' nothing to open.
         If ListView1.SelectedItems.Count > 0 Then
-            Dim str As String = ListView1.FocusedItem.Text
+            Dim filename As String = ListView1.FocusedItem.Text
             ' gadget.xml is never opened as a text tab. The properties form is shown instead.
-            If str = "gadget.xml" Then
+            If filename = "gadget.xml" Then
                 MsgBox("В режиме 'Простой' нельзя редактировать файл gadget.xml в редакторе", MsgBoxStyle.Information, "Редактирование")
                 XMLEditor.Show()
             End If
             ' EndsWith is case-sensitive, so an item named "a.HTML" opens no tab. .txt and .xml
             ' items also open none.
-            If str.EndsWith(".html") Then
+            If filename.EndsWith(".html") Then
                 ' Looking the tab up by file name reuses an open tab instead of adding a second
                 ' tab for the same file.
-                Dim fm As Boolean = tabcontrol.TabPages.ContainsKey(str)
-                If fm Then
-                    tabcontrol.SelectTab(str)
+                If tabcontrol.TabPages.ContainsKey(filename) Then
+                    tabcontrol.SelectTab(filename)
                 Else
                     Dim tbp = New TabPage
                     tbp.Text = ListView1.FocusedItem.Text
@@ -316,10 +315,9 @@ Public Class GeneralForm
                     tabcontrol.SelectedTab = tbp
                 End If
             End If
-            If str.EndsWith(".js") Then
-                Dim fm As Boolean = tabcontrol.TabPages.ContainsKey(str)
-                If fm Then
-                    tabcontrol.SelectTab(str)
+            If filename.EndsWith(".js") Then
+                If tabcontrol.TabPages.ContainsKey(filename) Then
+                    tabcontrol.SelectTab(filename)
                 Else
                     Dim tbp = New TabPage
                     tbp.Text = ListView1.FocusedItem.Text
@@ -335,10 +333,9 @@ Public Class GeneralForm
                     tabcontrol.SelectedTab = tbp
                 End If
             End If
-            If str.EndsWith(".css") Then
-                Dim fm As Boolean = tabcontrol.TabPages.ContainsKey(str)
-                If fm Then
-                    tabcontrol.SelectTab(str)
+            If filename.EndsWith(".css") Then
+                If tabcontrol.TabPages.ContainsKey(filename) Then
+                    tabcontrol.SelectTab(filename)
                 Else
                     Dim tbp = New TabPage
                     tbp.Text = ListView1.FocusedItem.Text
@@ -377,9 +374,9 @@ Public Class GeneralForm
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
         ' Deletes the selected file from tmp and closes its tab.
         If ListView1.SelectedItems.Count > 0 Then
-            Dim str As String = ListView1.SelectedItems(0).Text
-            File.Delete(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\Gadget Creator\tmp\" & str)
-            tabcontrol.TabPages.RemoveByKey(str)
+            Dim filename As String = ListView1.SelectedItems(0).Text
+            File.Delete(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\Gadget Creator\tmp\" & filename)
+            tabcontrol.TabPages.RemoveByKey(filename)
             refreshfiles()
         End If
     End Sub
